@@ -476,4 +476,384 @@ Partial Public Class ReportDataSet
         End Function
     End Class
     
+    '''<summary>
+    '''Represents the strongly named DataTable class.
+    '''</summary>
+    <Global.System.Serializable(),  _
+     Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
+    Partial Public Class AppointmentDataByWeekDataTable
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
+        
+        Private columnMondayCompleted As Global.System.Data.DataColumn
+        
+        Private columnTuesdayCompleted As Global.System.Data.DataColumn
+        
+        Private columnWednesdayCompleted As Global.System.Data.DataColumn
+        
+        Private columnThursdayCompleted As Global.System.Data.DataColumn
+        
+        Private columnFridayCompleted As Global.System.Data.DataColumn
+        
+        Private columnSaturdayCompleted As Global.System.Data.DataColumn
+        
+        Private columnSundayCompleted As Global.System.Data.DataColumn
+        
+        Private columnBreakBy As Global.System.Data.DataColumn
+        
+        Private columnMondayCancelled As Global.System.Data.DataColumn
+        
+        Private columnMondayNew As Global.System.Data.DataColumn
+        
+        Private columnMondayMissed As Global.System.Data.DataColumn
+        
+        Private columnTuesdayCancelled As Global.System.Data.DataColumn
+        
+        Private columnTuesdayNew As Global.System.Data.DataColumn
+        
+        Private columnTuesdayMissed As Global.System.Data.DataColumn
+        
+        Private columnWednesdayCancelled As Global.System.Data.DataColumn
+        
+        Private columnWednesdayNew As Global.System.Data.DataColumn
+        
+        Private columnWednesdayMissed As Global.System.Data.DataColumn
+        
+        Private columnThursdayCancelled As Global.System.Data.DataColumn
+        
+        Private columnThursdayNew As Global.System.Data.DataColumn
+        
+        Private columnThursdayMissed As Global.System.Data.DataColumn
+        
+        Private columnFridayCancelled As Global.System.Data.DataColumn
+        
+        Private columnFridayNew As Global.System.Data.DataColumn
+        
+        Private columnFridayMissed As Global.System.Data.DataColumn
+        
+        Private columnSaturdayCancelled As Global.System.Data.DataColumn
+        
+        Private columnSaturdayNew As Global.System.Data.DataColumn
+        
+        Private columnSaturdayMissed As Global.System.Data.DataColumn
+        
+        Private columnSundayCancelled As Global.System.Data.DataColumn
+        
+        Private columnSundayNew As Global.System.Data.DataColumn
+        
+        Private columnSundayMissed As Global.System.Data.DataColumn
+        
+        Private columnTotalCompleted As Global.System.Data.DataColumn
+        
+        Private columnTotalNew As Global.System.Data.DataColumn
+        
+        Private columnTotalMissed As Global.System.Data.DataColumn
+        
+        Private columnTotalCancelled As Global.System.Data.DataColumn
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub New()
+            MyBase.New
+            Me.TableName = "AppointmentDataByWeek"
+            Me.BeginInit
+            Me.InitClass
+            Me.EndInit
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal table As Global.System.Data.DataTable)
+            MyBase.New
+            Me.TableName = table.TableName
+            If (table.CaseSensitive <> table.DataSet.CaseSensitive) Then
+                Me.CaseSensitive = table.CaseSensitive
+            End If
+            If (table.Locale.ToString <> table.DataSet.Locale.ToString) Then
+                Me.Locale = table.Locale
+            End If
+            If (table.Namespace <> table.DataSet.Namespace) Then
+                Me.Namespace = table.Namespace
+            End If
+            Me.Prefix = table.Prefix
+            Me.MinimumCapacity = table.MinimumCapacity
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+            Me.InitVars
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property MondayCompletedColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnMondayCompleted
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property TuesdayCompletedColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTuesdayCompleted
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property WednesdayCompletedColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnWednesdayCompleted
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ThursdayCompletedColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnThursdayCompleted
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property FridayCompletedColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnFridayCompleted
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property SaturdayCompletedColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSaturdayCompleted
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property SundayCompletedColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSundayCompleted
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property BreakByColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBreakBy
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property MondayCancelledColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnMondayCancelled
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property MondayNewColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnMondayNew
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property MondayMissedColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnMondayMissed
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property TuesdayCancelledColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTuesdayCancelled
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property TuesdayNewColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTuesdayNew
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property TuesdayMissedColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTuesdayMissed
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property WednesdayCancelledColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnWednesdayCancelled
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property WednesdayNewColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnWednesdayNew
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property WednesdayMissedColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnWednesdayMissed
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ThursdayCancelledColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnThursdayCancelled
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ThursdayNewColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnThursdayNew
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ThursdayMissedColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnThursdayMissed
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property FridayCancelledColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnFridayCancelled
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property FridayNewColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnFridayNew
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+         Global.System.ComponentModel.Browsable(false)>  _
+        Public ReadOnly Property Count() As Integer
+            Get
+                Return Me.Rows.Count
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Default ReadOnly Property Item(ByVal index As Integer) As AppointmentDataByWeekRow
+            Get
+                Return CType(Me.Rows(index),AppointmentDataByWeekRow)
+            End Get
+        End Property
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event AppointmentDataByWeekRowChanging As AppointmentDataByWeekRowChangeEventHandler
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event AppointmentDataByWeekRowChanged As AppointmentDataByWeekRowChangeEventHandler
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event AppointmentDataByWeekRowDeleting As AppointmentDataByWeekRowChangeEventHandler
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event AppointmentDataByWeekRowDeleted As AppointmentDataByWeekRowChangeEventHandler
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Overloads Sub AddAppointmentDataByWeekRow(ByVal row As AppointmentDataByWeekRow)
+            Me.Rows.Add(row)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Overridable Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Overrides Function Clone() As Global.System.Data.DataTable
+            Dim cln As AppointmentDataByWeekDataTable = CType(MyBase.Clone,AppointmentDataByWeekDataTable)
+            cln.InitVars
+            Return cln
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+            Return New AppointmentDataByWeekDataTable()
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub InitVars()
+            Me.columnMondayCompleted = MyBase.Columns("MondayCompleted")
+            Me.columnTuesdayCompleted = MyBase.Columns("TuesdayCompleted")
+            Me.columnWednesdayCompleted = MyBase.Columns("WednesdayCompleted")
+            Me.columnThursdayCompleted = MyBase.Columns("ThursdayCompleted")
+            Me.columnFridayCompleted = MyBase.Columns("FridayCompleted")
+            Me.columnSaturdayCompleted = MyBase.Columns("SaturdayCompleted")
+            Me.columnSundayCompleted = MyBase.Columns("SundayCompleted")
+            Me.columnBreakBy = MyBase.Columns("BreakBy")
+            Me.columnMondayCancelled = MyBase.Columns("MondayCancelled")
+            Me.columnMondayNew = MyBase.Columns("MondayNew")
+            Me.columnMondayMissed = MyBase.Columns("MondayMissed")
+            Me.columnTuesdayCancelled = MyBase.Columns("TuesdayCancelled")
+            Me.columnTuesdayNew = MyBase.Columns("TuesdayNew")
+            Me.columnTuesdayMissed = MyBase.Columns("TuesdayMissed")
+            Me.columnWednesdayCancelled = MyBase.Columns("WednesdayCancelled")
+            Me.columnWednesdayNew = MyBase.Columns("WednesdayNew")
+            Me.columnWednesdayMissed = MyBase.Columns("WednesdayMissed")
+            Me.columnThursdayCancelled = MyBase.Columns("ThursdayCancelled")
+            Me.columnThursdayNew = MyBase.Columns("ThursdayNew")
+            Me.columnThursdayMissed = MyBase.Columns("ThursdayMissed")
+            Me.columnFridayCancelled = MyBase.Columns("FridayCancelled")
+            Me.columnFridayNew = MyBase.Columns("FridayNew")
+            Me.columnFridayMissed = MyBase.Columns("FridayMissed")
+            Me.columnSaturdayCancelled = MyBase.Columns("SaturdayCancelled")
+            Me.columnSaturdayNew = MyBase.Columns("SaturdayNew")
+            Me.columnSaturdayMissed = MyBase.Columns("SaturdayMissed")
+            Me.columnSundayCancelled = MyBase.Columns("SundayCancelled")
+            Me.columnSundayNew = MyBase.Columns("SundayNew")
+            Me.columnSundayMissed = MyBase.Columns("SundayMissed")
+            Me.columnTotalCompleted = MyBase.Columns("TotalCompleted")
+            Me.columnTotalNew = MyBase.Columns("TotalNew")
+            Me.columnTotalMissed = MyBase.Columns("TotalMissed")
+            Me.columnTotalCancelled = MyBase.Columns("TotalCancelled")
+        End Sub
+    End Class
+    
 End Class

@@ -388,6 +388,21 @@ Partial Public Class ReportDataSet
         Return type
     End Function
     
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub AppointmentDataRowChangeEventHandler(ByVal sender As Object, ByVal e As AppointmentDataRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub OfficeDataRowChangeEventHandler(ByVal sender As Object, ByVal e As OfficeDataRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub AppointmentDataByWeekRowChangeEventHandler(ByVal sender As Object, ByVal e As AppointmentDataByWeekRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub LabelDataRowChangeEventHandler(ByVal sender As Object, ByVal e As LabelDataRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub RecieptDataRowChangeEventHandler(ByVal sender As Object, ByVal e As RecieptDataRowChangeEvent)
+    
     '''<summary>
     '''Represents the strongly named DataTable class.
     '''</summary>
