@@ -18,7 +18,7 @@ Public Class LabelDesigner
         If (lvLabels.SelectedItems.Count > 0) Then
             Call Close()
             ' Only the first selected row is used, and its Tag must hold a ReportLabel.
-            Dim Report As New ReportViewer(Nothing, Nothing, ReportViewer.ReportType.CancelledAppt, 0, CType(lvLabels.SelectedItems.Item(0).Tag, ReportLabel))
+            Dim Report As New ReportViewer(Nothing, Nothing, ReportViewer.ReportType.Labels, 0, CType(lvLabels.SelectedItems.Item(0).Tag, ReportLabel))
             Report.StartPosition = FormStartPosition.CenterScreen
             Report.Show()
         End If
