@@ -54,7 +54,7 @@ Public Class ReportSettings
             Dim sShowDxInCol As String = "null"
             Dim sShowDxInDesc As String = "null"
             Dim sShowDxCodes As String = "null"
-            Dim sConsentMsg As String = "null"
+            Dim sConsentMsg As String = ""
             Dim sFooterHeight As String = "null"
             Dim sSqlUnits As String = "Null"
 

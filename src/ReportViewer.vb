@@ -1672,7 +1672,7 @@ Partial Public Class ReportViewer
         Dim i, j As Integer
         Dim para As C1.C1Preview.RenderParagraph
         Dim totalPrice As Double = 0.0 ' unit price
-        Dim unitCount As Integer = 0
+        Dim unitCount As Decimal = 0 ' the charge: a line total with tax
         Dim amount As Double = 0.0 'amount of cpt code=unit*quantity
         Dim totalPrice1 As Decimal = 0
         Dim codeDesc As String = ""
