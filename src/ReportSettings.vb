@@ -54,7 +54,7 @@ Public Class ReportSettings
             Dim sShowDxInCol As String = "null"
             Dim sShowDxInDesc As String = "null"
             Dim sShowDxCodes As String = "null"
-            Dim sConsentMsg As String = ""
+            Dim sConsentMsg As String = "null"
             Dim sFooterHeight As String = "null"
             Dim sSqlUnits As String = "Null"
 
@@ -73,7 +73,7 @@ Public Class ReportSettings
             If rbDxCodesInCol.Checked = True Then sShowDxInCol = "'Y'"
             If rbDxCodesInDesc.Checked = True Then sShowDxInDesc = "'Y'"
             If cbShowDxCodes.Checked = True Then sShowDxCodes = "'Y'"
-            If txtConsent.Text <> "" Then sConsentMsg = txtConsent.Text
+            If txtConsent.Text <> "" Then sConsentMsg = "'" & FixQuotesForSql(txtConsent.Text) & "'"
             ' A footer height of zero stores NULL for both height and units. If the text is not a
             ' number, CDec throws and the catch below shows the error, so nothing is saved.
             If CDec(txtFooterHeight.Text) <> 0.0 Then
@@ -109,8 +109,8 @@ Public Class ReportSettings
             & ", show_dxcodes_in_col=" & sShowDxInCol _
             & ", show_dxcodes_in_desc=" & sShowDxInDesc _
             & ", show_dxcodes=" & sShowDxCodes _
-            & ",consent_msg= '" & FixQuotesForSql(sConsentMsg) _
-            & "',  footer_height=" & sFooterHeight _
+            & ",consent_msg= " & sConsentMsg _
+            & ",  footer_height=" & sFooterHeight _
             & ",units_type=" & sSqlUnits _
             & " Else insert into report_settings(show_amount, show_unit_price, show_cpt_code, " _
             & "show_custom_msg, show_provider_info,show_npi, show_license, show_next_visit_dt, " _
@@ -121,8 +121,8 @@ Public Class ReportSettings
             & sShowCustomMsg & "," & sShowProvider & "," & sShowNpi & "," _
             & sShowLicense & "," & sShowNextVisit & "," & sShowConsent & "," _
             & sShowSalesTax & "," & sShowTaxRate & "," & sShowPatientSignature & "," _
-            & sShowDxInCol & "," & sShowDxInDesc & "," & sShowDxCodes & ",'" _
-            & FixQuotesForSql(sConsentMsg) & "'," & sFooterHeight & "," & sSqlUnits & ")"
+            & sShowDxInCol & "," & sShowDxInDesc & "," & sShowDxCodes & "," _
+            & sConsentMsg & "," & sFooterHeight & "," & sSqlUnits & ")"
             ExecuteNonQuery(gDBConnection1, CommandType.Text, strSql)
         Catch ex As Exception
             MessageBox.Show("Error. Failed to save report settings.")

@@ -48,7 +48,7 @@ Public Class LabelAndSettingsTests
         Assert.Equal(1, CInt(Scalar("select count(*) from report_settings")))
         Assert.Equal("Y", Scalar("select show_npi from report_settings"))
         Assert.True(IsDBNull(Scalar("select show_amount from report_settings")))
-        Assert.Equal("", Scalar("select consent_msg from report_settings"))
+        Assert.True(IsDBNull(Scalar("select consent_msg from report_settings")))
         Assert.Equal(2.25D, Scalar("select footer_height from report_settings"))
         Assert.Equal("mm", Scalar("select units_type from report_settings"))
         form.Close()
