@@ -692,13 +692,13 @@ Partial Public Class ReportViewer
             If _reportBy = 1 Then
                 c1CompletedApptsReport.Fields("lblBreakBy").Text = "Provider"
                 ' In this mode the first column is the patient name and the second the provider,
-                ' so order by 1,2 sorts by patient, then provider. In the other two modes the
+                ' so order by 2,1 sorts by provider, then patient. In the other two modes the
                 ' first column is the visit or service description.
                 sqlStr = "select p.first_name + ' ' + p.last_name nam, pro.first_name+' '+pro.last_name pro_name,a_s.description, a.check_out_time" & _
                 " from appointment_status a_s, patient p, appointments a ,providers pro" & _
                 " where a.start_dt between '" & startDate & "' and '" & _endDate & "' and a_s.status_id=2" & _
                 " and a.status_id=a_s.status_id and a.patient_id=p.patient_id and a.provider_id=pro.provider_id group by pro.first_name, pro.last_name,p.last_name, p.first_name, a_s.description, a.check_out_time "
-                sqlOrderBy = " order by 1,2 "
+                sqlOrderBy = " order by 2,1 "
             ElseIf _reportBy = 2 Then
                 c1CompletedApptsReport.Fields("lblBreakBy").Text = "Visit Type"
                 sqlStr = "select v.description pro_name, a_s.description, p.first_name + ' ' + p.last_name nam, a.check_out_time" & _

@@ -59,9 +59,9 @@ Public Class AppointmentReportTests
         FillAppointments()
         Dim report As C1.C1Report.C1Report = OpenViewer("CompletedAppts", "11/01/2026", "11/30/2026", "1").c1CompletedApptsReport
         Dim lines As String() = RecordsOf(report).Select(Function(r) CStr(r("BreakBy") & "|" & r("PatientName") & "|" & r("Completed"))).ToArray()
-        Assert.Equal({"Ann Lee|Jane Roe|" & #11/2/2026#.ToShortDateString, "Bob Ray|Jane Roe|" & #11/9/2026#.ToShortDateString, _
-                      "Ann Lee|John Doe|" & #11/3/2026#.ToShortDateString}, lines)
-        Assert.Equal("Total Completed for Ann Lee", RecordsOf(report)(2)("TotalCompleted"))
+        Assert.Equal({"Ann Lee|Jane Roe|" & #11/2/2026#.ToShortDateString, "Ann Lee|John Doe|" & #11/3/2026#.ToShortDateString, _
+                      "Bob Ray|Jane Roe|" & #11/9/2026#.ToShortDateString}, lines)
+        Assert.Equal("Total Completed for Bob Ray", RecordsOf(report)(2)("TotalCompleted"))
         Assert.Equal("SCH 003", report.Fields("lblRptCode").Text)
     End Sub
 
