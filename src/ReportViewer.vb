@@ -1236,7 +1236,7 @@ Partial Public Class ReportViewer
 
         'Get paymentTotalPrice, Quantity, cpt code, taxable, pmt description
         fgBilledCodes.Rows.RemoveRange(0, fgBilledCodes.Rows.Count - 1)
-        fgPayments.Rows.RemoveRange(0, fgBilledCodes.Rows.Count - 1)
+        fgPayments.Rows.RemoveRange(0, fgPayments.Rows.Count - 1)
         ' Only the first matching row is read. If the payment id has no row, the fields keep their
         ' earlier values. _caseId is set here for receipts, since the constructor stores it only
         ' for payment history.
@@ -1286,6 +1286,8 @@ Partial Public Class ReportViewer
         dr.Close()
 
         'Populate billed codes...
+        ' row is the last pre-filled row until a billed code is added below it.
+        row = tblRow
         For Each fgrow In fgBilledCodes.Rows
             If fgrow.Index > 0 Then
                 codeDescription = fgrow(3)
@@ -1640,8 +1642,8 @@ Partial Public Class ReportViewer
         Loop
         dr.Close()
         serviceDate.Style.Font = New Font("Arial", 11, FontStyle.Regular)
-        ' The date of service printed is today's date, not PaymentDt.
-        serviceDate.Text = vbNewLine & "Date of Service:  " & Now.ToString("MM/dd/yyyy") & vbNewLine & vbNewLine
+        ' The date of service printed is the payment's date, PaymentDt.
+        serviceDate.Text = vbNewLine & "Date of Service:  " & PaymentDt.ToString("MM/dd/yyyy") & vbNewLine & vbNewLine
         footer.Style.Font = New Font("Arial", 11, FontStyle.Regular)
         doc.Body.Children.Add(fieldName)
         doc.Body.Children.Add(doctorInfo)

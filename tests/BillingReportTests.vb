@@ -10,7 +10,7 @@ Public Class BillingReportTests
                  "show_consent", "show_next_visit_dt", "show_provider_info", "show_npi")
         Appointment(10, 1, 1, 1, Nothing, #1/5/2099 9:00:00 AM#, #10/1/2026#)
         Dim text As String = CType(Open("Reciept", "1", "1"), ReportViewer).PrintPreview.Text
-        For Each expected As String In {"Sample Wellness Practice", "Roe, Jane", "Therapeutic massage", "97124", "40.00", "80.00", _
+        For Each expected As String In {"Sample Wellness Practice", "Roe, Jane", "Date of Service:  11/02/2026", "Therapeutic massage", "97124", "40.00", "80.00", _
                                         "Hot stone add-on", "X42", "60.00", "$140.00", "8.25%", "$6.60", "$146.60", "$100.00", "$46.60", _
                                         "I agree to treatment.", "Provider Name: Ann Lee", "Npi: 1234567890", _
                                         "Your next visit date is " & #1/5/2099#.ToShortDateString}
@@ -28,6 +28,10 @@ Public Class BillingReportTests
         For Each hidden As String In {"Amount", "Unit Price", "Code", "97124", "40.00", "Total Charges", "Outstanding Due", "Your next visit"}
             Assert.DoesNotContain(hidden, text)
         Next
+        ' A payment with no billed code still prints its receipt.
+        Payment(2, #11/20/2026#, 0D)
+        Detail(4, 2, Nothing, Nothing, 20D, "Cash")
+        Assert.Contains("Roe, Jane", CType(Open("Reciept", "1", "2"), ReportViewer).PrintPreview.Text)
     End Sub
 
     <Fact> Public Sub PaymentHistoryListsChargesWithTaxAndCentsCreditsAndTheTotal()
