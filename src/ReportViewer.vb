@@ -1935,7 +1935,6 @@ Partial Public Class ReportViewer
         dateRange.Text = "From:  " & _fromDate & vbTab & "To:" & _toDate & vbNewLine & vbNewLine
         dateRange.Style.TextAlignHorz = C1.C1Preview.AlignHorzEnum.Center
         tableArea.Style.Font = New Font("Arial", 11, FontStyle.Regular)
-        doc.PageLayouts.Default.Overlay = New C1.C1Preview.RenderText("Date Printed: " & Now.ToString("u").Substring(0, 10), C1.C1Preview.AlignHorzEnum.Right)
         Dim title2 As New C1.C1Preview.RenderText("Transaction Listing", New Font("Arial", 14, FontStyle.Regular), C1.C1Preview.AlignHorzEnum.Center)
         doc.Body.Children.Add(topInfoArea)
         doc.Body.Children.Add(patientInfo)
@@ -1943,6 +1942,7 @@ Partial Public Class ReportViewer
         doc.Body.Children.Add(dateRange)
         doc.Body.Children.Add(tableArea)
         doc.PageLayouts.Default = New C1.C1Preview.PageLayout
+        doc.PageLayouts.Default.Overlay = New C1.C1Preview.RenderText("Date Printed: " & Now.ToString("u").Substring(0, 10), C1.C1Preview.AlignHorzEnum.Right)
 
         ' C1PrintDocument replaces [PageNo] and [PageCount] when the page is rendered.
         doc.PageLayouts.Default.PageFooter = New C1.C1Preview.RenderText("Page [PageNo] of [PageCount]", C1.C1Preview.AlignHorzEnum.Center)
@@ -2049,10 +2049,10 @@ Partial Public Class ReportViewer
         strSql += " (appointments d inner join visit_type e on d.visit_type_id = e.visit_type_id ) "
         strSql += " on a.appointment_id = d.appointment_id "
         fromDate = Replace(_fromDate, "'", "''")
-        toDate = Replace(_toDate, "'", "''")
-        ' Unlike the appointment reports, the end date is used as given. between includes it only
-        ' up to its time part, which is midnight when the string carries no time.
-        strSql += " where a.patient_id = " & _patientId.ToString & " and a.payment_dt between '" & fromDate & "' AND '" & toDate & "'"
+        ' The end date is taken whole, as in the appointment reports: payments before midnight
+        ' after it count, whatever their time of day.
+        toDate = CType(_toDate, Date).AddDays(1).ToShortDateString
+        strSql += " where a.patient_id = " & _patientId.ToString & " and a.payment_dt >= '" & fromDate & "' AND a.payment_dt < '" & toDate & "'"
         ' Ordering by payment_dt keeps all details of one payment date together. The header and
         ' balance logic in the loop below needs that, because it starts a new group whenever the
         ' date changes.

@@ -47,7 +47,8 @@ Public Class BillingReportTests
 
     <Fact> Public Sub FeeHistoryKeepsABalanceForEachPaymentDateAndCountsCredits()
         FillBilling()
-        Payment(2, #11/20/2026#, 0D)
+        ' Paid in the afternoon of the range's last day.
+        Payment(2, #11/30/2026 2:30:00 PM#, 0D)
         Detail(4, 2, 1, 1, 45D, Nothing)
         Detail(5, 2, Nothing, Nothing, 20D, "Cash")
         Payment(3, #12/20/2026#, 0D)
