@@ -318,11 +318,11 @@ Partial Public Class ReportViewer
         Dim totalCancelled As Integer = 0
         Dim totalNew As Integer = 0
         Dim totalMissed As Integer = 0
-        Dim CatMon As Integer = 0
-        Dim CatTue As Integer = 0
-        Dim CatWed As Integer = 0
-        Dim CatThurs As Integer = 0
-        Dim CatFri As Integer = 0
+        Dim CompMon As Integer = 0
+        Dim CompTue As Integer = 0
+        Dim CompWed As Integer = 0
+        Dim CompThurs As Integer = 0
+        Dim CompFri As Integer = 0
         Dim CnlMon As Integer = 0
         Dim CnlTue As Integer = 0
         Dim CnlWed As Integer = 0
@@ -338,11 +338,11 @@ Partial Public Class ReportViewer
         Dim MissWed As Integer = 0
         Dim MissThurs As Integer = 0
         Dim MissFri As Integer = 0
-        Dim SatCat As Integer = 0
+        Dim SatComp As Integer = 0
         Dim SatCnl As Integer = 0
         Dim SatNew As Integer = 0
         Dim SatMiss As Integer = 0
-        Dim SunCat As Integer = 0
+        Dim SunComp As Integer = 0
         Dim SunCnl As Integer = 0
         Dim SunNew As Integer = 0
         Dim SunMiss As Integer = 0
@@ -414,31 +414,31 @@ Partial Public Class ReportViewer
                 rowName = sNullToEmpty(dr("nam"))
                 If rowName <> UName And UName <> "" Then
                     breakByRow = ds.AppointmentDataByWeek.NewRow()
-                    breakByRow("MondayCompleted") = CatMon
+                    breakByRow("MondayCompleted") = CompMon
                     breakByRow("MondayCancelled") = CnlMon
                     breakByRow("MondayNew") = NewMon
                     breakByRow("MondayMissed") = MissMon
-                    breakByRow("TuesdayCompleted") = CatTue
+                    breakByRow("TuesdayCompleted") = CompTue
                     breakByRow("TuesdayCancelled") = CnlTue
                     breakByRow("TuesdayNew") = NewTue
                     breakByRow("TuesdayMissed") = MissTue
-                    breakByRow("WednesdayCompleted") = CatWed
+                    breakByRow("WednesdayCompleted") = CompWed
                     breakByRow("WednesdayCancelled") = CnlWed
                     breakByRow("WednesdayNew") = NewWed
                     breakByRow("WednesdayMissed") = MissWed
-                    breakByRow("ThursdayCompleted") = CatThurs
+                    breakByRow("ThursdayCompleted") = CompThurs
                     breakByRow("ThursdayCancelled") = CnlThurs
                     breakByRow("ThursdayNew") = NewThurs
                     breakByRow("ThursdayMissed") = MissThurs
-                    breakByRow("FridayCompleted") = CatFri
+                    breakByRow("FridayCompleted") = CompFri
                     breakByRow("FridayCancelled") = CnlFri
                     breakByRow("FridayNew") = NewFri
                     breakByRow("FridayMissed") = MissFri
-                    breakByRow("SaturdayCompleted") = SatCat
+                    breakByRow("SaturdayCompleted") = SatComp
                     breakByRow("SaturdayCancelled") = SatCnl
                     breakByRow("SaturdayNew") = SatNew
                     breakByRow("SaturdayMissed") = SatMiss
-                    breakByRow("SundayCompleted") = SunCat
+                    breakByRow("SundayCompleted") = SunComp
                     breakByRow("SundayCancelled") = SunCnl
                     breakByRow("SundayNew") = SunNew
                     breakByRow("SundayMissed") = SunMiss
@@ -448,31 +448,31 @@ Partial Public Class ReportViewer
                     breakByRow("TotalNew") = totalNew
                     breakByRow("TotalMissed") = totalMissed
                     ds.AppointmentDataByWeek.AddAppointmentDataByWeekRow(breakByRow)
-                    CatMon = 0
+                    CompMon = 0
                     MissMon = 0
                     CnlMon = 0
                     NewMon = 0
-                    CatTue = 0
+                    CompTue = 0
                     CnlTue = 0
                     NewTue = 0
                     MissTue = 0
-                    CatWed = 0
+                    CompWed = 0
                     CnlWed = 0
                     NewWed = 0
                     MissWed = 0
-                    CatThurs = 0
+                    CompThurs = 0
                     CnlThurs = 0
                     NewThurs = 0
                     MissThurs = 0
-                    CatFri = 0
+                    CompFri = 0
                     CnlFri = 0
                     NewFri = 0
                     MissFri = 0
-                    SatCat = 0
+                    SatComp = 0
                     SatCnl = 0
                     SatNew = 0
                     SatMiss = 0
-                    SunCat = 0
+                    SunComp = 0
                     SunCnl = 0
                     SunNew = 0
                     SunMiss = 0
@@ -490,7 +490,7 @@ Partial Public Class ReportViewer
                 Select Case intNullToEmpty(dr("weekday")) - 1
                     Case 1
                         If sNullToEmpty(dr("description")) = "Completed" Then
-                            CatMon += intNullToEmpty(dr("cnt"))
+                            CompMon += intNullToEmpty(dr("cnt"))
                             totalCompleted += intNullToEmpty(dr("cnt"))
                         End If
                         If sNullToEmpty(dr("description")) = "Cancelled" Then
@@ -507,7 +507,7 @@ Partial Public Class ReportViewer
                         End If
                     Case 2
                         If sNullToEmpty(dr("description")) = "Completed" Then
-                            CatTue += intNullToEmpty(dr("cnt"))
+                            CompTue += intNullToEmpty(dr("cnt"))
                             totalCompleted += intNullToEmpty(dr("cnt"))
                         End If
                         If sNullToEmpty(dr("description")) = "Cancelled" Then
@@ -524,7 +524,7 @@ Partial Public Class ReportViewer
                         End If
                     Case 3
                         If sNullToEmpty(dr("description")) = "Completed" Then
-                            CatWed += intNullToEmpty(dr("cnt"))
+                            CompWed += intNullToEmpty(dr("cnt"))
                             totalCompleted += intNullToEmpty(dr("cnt"))
                         End If
                         If sNullToEmpty(dr("description")) = "Cancelled" Then
@@ -541,7 +541,7 @@ Partial Public Class ReportViewer
                         End If
                     Case 4
                         If sNullToEmpty(dr("description")) = "Completed" Then
-                            CatThurs += intNullToEmpty(dr("cnt"))
+                            CompThurs += intNullToEmpty(dr("cnt"))
                             totalCompleted += intNullToEmpty(dr("cnt"))
                         End If
                         If sNullToEmpty(dr("description")) = "Cancelled" Then
@@ -558,7 +558,7 @@ Partial Public Class ReportViewer
                         End If
                     Case 5
                         If sNullToEmpty(dr("description")) = "Completed" Then
-                            CatFri += intNullToEmpty(dr("cnt"))
+                            CompFri += intNullToEmpty(dr("cnt"))
                             totalCompleted += intNullToEmpty(dr("cnt"))
                         End If
                         If sNullToEmpty(dr("description")) = "Cancelled" Then
@@ -575,7 +575,7 @@ Partial Public Class ReportViewer
                         End If
                     Case 6
                         If sNullToEmpty(dr("description")) = "Completed" Then
-                            SatCat += intNullToEmpty(dr("cnt"))
+                            SatComp += intNullToEmpty(dr("cnt"))
                             totalCompleted += intNullToEmpty(dr("cnt"))
                         End If
                         If sNullToEmpty(dr("description")) = "Cancelled" Then
@@ -592,7 +592,7 @@ Partial Public Class ReportViewer
                         End If
                     Case 0
                         If sNullToEmpty(dr("description")) = "Completed" Then
-                            SunCat += intNullToEmpty(dr("cnt"))
+                            SunComp += intNullToEmpty(dr("cnt"))
                             totalCompleted += intNullToEmpty(dr("cnt"))
                         End If
                         If sNullToEmpty(dr("description")) = "Cancelled" Then
@@ -615,31 +615,31 @@ Partial Public Class ReportViewer
             breakByRow = ds.AppointmentDataByWeek.NewRow()
             ' DataRow column lookup falls back to a case-insensitive match, so these lower-case
             ' names reach the same columns written inside the loop.
-            breakByRow("mondayCompleted") = CatMon
+            breakByRow("mondayCompleted") = CompMon
             breakByRow("mondayCancelled") = CnlMon
             breakByRow("mondayNew") = NewMon
             breakByRow("mondayMissed") = MissMon
-            breakByRow("tuesdayCompleted") = CatTue
+            breakByRow("tuesdayCompleted") = CompTue
             breakByRow("tuesdayCancelled") = CnlTue
             breakByRow("tuesdayNew") = NewTue
             breakByRow("tuesdayMissed") = MissTue
-            breakByRow("wednesdayCompleted") = CatWed
+            breakByRow("wednesdayCompleted") = CompWed
             breakByRow("wednesdayCancelled") = CnlWed
             breakByRow("wednesdayNew") = NewWed
             breakByRow("wednesdayMissed") = MissWed
-            breakByRow("thursdayCompleted") = CatThurs
+            breakByRow("thursdayCompleted") = CompThurs
             breakByRow("thursdayCancelled") = CnlThurs
             breakByRow("thursdayNew") = NewThurs
             breakByRow("thursdayMissed") = MissThurs
-            breakByRow("fridayCompleted") = CatFri
+            breakByRow("fridayCompleted") = CompFri
             breakByRow("fridayCancelled") = CnlFri
             breakByRow("fridayNew") = NewFri
             breakByRow("fridayMissed") = MissFri
-            breakByRow("saturdayCompleted") = SatCat
+            breakByRow("saturdayCompleted") = SatComp
             breakByRow("saturdayCancelled") = SatCnl
             breakByRow("saturdayNew") = SatNew
             breakByRow("saturdayMissed") = SatMiss
-            breakByRow("sundayCompleted") = SunCat
+            breakByRow("sundayCompleted") = SunComp
             breakByRow("sundayCancelled") = SunCnl
             breakByRow("sundayNew") = SunNew
             breakByRow("sundayMissed") = SunMiss
@@ -1054,7 +1054,7 @@ Partial Public Class ReportViewer
         Dim dr As System.Data.SqlClient.SqlDataReader = Nothing
         Dim i, j As Integer
         Dim para As C1.C1Preview.RenderParagraph
-        Dim footerHeightStr, cd As String
+        Dim footerHeightStr, strSql As String
         Dim DESCRIPTIONCOL As Integer
         Dim CodeCol As Integer
         Dim dxCodeCol1, dxCodeCol2, dxCodeCol3, dxCodeCol4 As Integer
@@ -1075,10 +1075,10 @@ Partial Public Class ReportViewer
         Dim table1 As C1.C1Preview.RenderTable
         Dim tblCol, tblRow, row As Integer
         Dim arr(0) As Rectangle
-        Dim fieldName, doctorInfo, serviceDate, patientInfo, signature As C1.C1Preview.RenderField
-        Dim footerSettingsString As String
+        Dim officeName, doctorInfo, serviceDate, patientInfo, signature As C1.C1Preview.RenderField
+        Dim footerHeightUnit As String
 
-        fieldName = New C1.C1Preview.RenderField
+        officeName = New C1.C1Preview.RenderField
         doctorInfo = New C1.C1Preview.RenderField
         serviceDate = New C1.C1Preview.RenderField
         patientInfo = New C1.C1Preview.RenderField
@@ -1101,11 +1101,11 @@ Partial Public Class ReportViewer
         PriceCol = 9
         amountCol = 10
         footerHeightStr = ""
-        footerSettingsString = ""
-        cd = "select show_amount, show_unit_price, show_cpt_code, show_custom_msg, show_provider_info," & _
+        footerHeightUnit = ""
+        strSql = "select show_amount, show_unit_price, show_cpt_code, show_custom_msg, show_provider_info," & _
         "show_npi, show_license, show_next_visit_dt, show_consent, show_sales_tax, " & _
         " show_tax_rate, show_patient_signature, show_dxcodes_in_col, show_dxcodes_in_desc, show_dxCodes, footer_height,units_type from report_settings"
-        dr = dbHelper.ExecuteReader(gDBConnection1, CommandType.Text, cd)
+        dr = dbHelper.ExecuteReader(gDBConnection1, CommandType.Text, strSql)
 
         ' The flags are only ever set to True, never back to False. If report_settings holds
         ' several rows, any row with Y turns an option on. footer_height and units_type come from
@@ -1157,7 +1157,7 @@ Partial Public Class ReportViewer
                 End If
             End If
             footerHeightStr = decNullToZero(dr("footer_height")).ToString
-            footerSettingsString = sNullToEmpty(dr("units_type"))
+            footerHeightUnit = sNullToEmpty(dr("units_type"))
         Loop
         dr.Close()
         'Dx Codes not shown in separate cols if false
@@ -1240,10 +1240,10 @@ Partial Public Class ReportViewer
         ' Only the first matching row is read. If the payment id has no row, the fields keep their
         ' earlier values. _caseId is set here for receipts, since the constructor stores it only
         ' for payment history.
-        cd = "select appointment_id, fee_profile_id, payment_dt, case_id, tax_rate "
-        cd += " from patient_payment "
-        cd += " where payment_id = " & _paymentId.ToString
-        dr = dbHelper.ExecuteReader(gDBConnection1, CommandType.Text, cd)
+        strSql = "select appointment_id, fee_profile_id, payment_dt, case_id, tax_rate "
+        strSql += " from patient_payment "
+        strSql += " where payment_id = " & _paymentId.ToString
+        dr = dbHelper.ExecuteReader(gDBConnection1, CommandType.Text, strSql)
         If dr.Read Then
             _appointmentId = intNullToEmpty(dr("appointment_id"))
             _feeProfileId = intNullToEmpty(dr("fee_profile_id"))
@@ -1252,14 +1252,14 @@ Partial Public Class ReportViewer
             _taxRate = decNullToZero(dr("tax_rate"))
         End If
         dr.Close()
-        cd = "select a.units, a.amt, a.cpt_code_id, b.cpt_code, b.alternate_code, b.description, b.taxable, a.description payment_description " & _
+        strSql = "select a.units, a.amt, a.cpt_code_id, b.cpt_code, b.alternate_code, b.description, b.taxable, a.description payment_description " & _
                 " from patient_payment_detail a, cpt_codes b"
-        cd += " where a.payment_id = " & _paymentId.ToString
+        strSql += " where a.payment_id = " & _paymentId.ToString
         ' *= is SQL Server's older outer-join operator. It keeps payment detail lines that have no
         ' matching cpt_codes row, and those lines fall into the payment branch below.
-        cd += " and a.cpt_code_id *= b.cpt_code_id "
-        cd += " order by detail_id"
-        dr = dbHelper.ExecuteReader(gDBConnection1, CommandType.Text, cd)
+        strSql += " and a.cpt_code_id *= b.cpt_code_id "
+        strSql += " order by detail_id"
+        dr = dbHelper.ExecuteReader(gDBConnection1, CommandType.Text, strSql)
         Do While dr.Read
             ' Lines with a positive code id are billed codes and go to fgBilledCodes. All other
             ' lines are payments and go to fgPayments.
@@ -1338,16 +1338,16 @@ Partial Public Class ReportViewer
                     ' In this mode the cell's render object is replaced by an area holding the
                     ' description and a Dx line. That replaces the text set on the description
                     ' cell above.
-                    Dim descriptionText As New C1.C1Preview.RenderText
                     Dim dxcodeText As New C1.C1Preview.RenderText
+                    Dim descriptionText As New C1.C1Preview.RenderText
                     Dim area As New C1.C1Preview.RenderArea
-                    dxcodeText.Text = codeDescription
-                    descriptionText.Text = "Dx1:S52.321A, Dx2:S52.321A, Dx3:S52.321A, Dx4:S52.321A"
-                    descriptionText.Style.FontSize = 10
-                    descriptionText.Style.TextAlignHorz = C1.C1Preview.AlignHorzEnum.Right
-                    descriptionText.Style.TextAlignVert = C1.C1Preview.AlignVertEnum.Top
-                    area.Children.Add(dxcodeText)
+                    descriptionText.Text = codeDescription
+                    dxcodeText.Text = "Dx1:S52.321A, Dx2:S52.321A, Dx3:S52.321A, Dx4:S52.321A"
+                    dxcodeText.Style.FontSize = 10
+                    dxcodeText.Style.TextAlignHorz = C1.C1Preview.AlignHorzEnum.Right
+                    dxcodeText.Style.TextAlignVert = C1.C1Preview.AlignVertEnum.Top
                     area.Children.Add(descriptionText)
+                    area.Children.Add(dxcodeText)
                     table1.Cells(row, DESCRIPTIONCOL).RenderObject = area
                 End If
                 table1.Cells(row, QuanitityCol).Text = unitCount.ToString
@@ -1553,8 +1553,8 @@ Partial Public Class ReportViewer
             ' The next visit is looked up for the global current patient, not for _patientId.
             ' min() always returns one row, and that row is NULL when there is no future
             ' appointment, which the else branch covers.
-            cd = "select min(start_dt) visit from appointments where patient_id=" & gnCurrentPatientId.ToString & " and start_dt>getdate()"
-            dr = dbHelper.ExecuteReader(gDBConnection1, CommandType.Text, cd)
+            strSql = "select min(start_dt) visit from appointments where patient_id=" & gnCurrentPatientId.ToString & " and start_dt>getdate()"
+            dr = dbHelper.ExecuteReader(gDBConnection1, CommandType.Text, strSql)
             Do While dr.Read
 
                 If Not dr.IsDBNull(0) Then
@@ -1567,13 +1567,13 @@ Partial Public Class ReportViewer
             footer.Children.Add(visitDate)
         End If
         If bShowProviderInfo Then
-            Dim render1 As New C1.C1Preview.RenderText
+            Dim providerInfo As New C1.C1Preview.RenderText
             Dim title As String = ""
             ' License and NPI are tested by position: 2 is license_no and 3 is npi, so the select
             ' list order matters. If no row comes back, an empty text block is still added.
-            cd = "select p.first_name,p.last_name,p.license_no,p.npi from providers p, cases c where p.provider_id=c.provider_id and c.case_id=" & _
+            strSql = "select p.first_name,p.last_name,p.license_no,p.npi from providers p, cases c where p.provider_id=c.provider_id and c.case_id=" & _
             _caseId.ToString
-            dr = dbHelper.ExecuteReader(gDBConnection1, CommandType.Text, cd)
+            dr = dbHelper.ExecuteReader(gDBConnection1, CommandType.Text, strSql)
             Do While dr.Read
                 title = vbCrLf & vbTab & "Provider Information" & vbCrLf & vbTab & "Provider Name: " & sNullToEmpty(dr("first_name")) & " " & sNullToEmpty(dr("last_name")) & vbCrLf
                 If bShowLicense Then
@@ -1590,10 +1590,10 @@ Partial Public Class ReportViewer
                         title = title & vbTab & "Npi: N/A"
                     End If
                 End If
-                render1.Text = title
+                providerInfo.Text = title
             Loop
             dr.Close()
-            footer.Children.Add(render1)
+            footer.Children.Add(providerInfo)
 
         End If
 
@@ -1601,9 +1601,9 @@ Partial Public Class ReportViewer
         ' report_settings, and the last row wins.
         If bShowConsent Then
             Dim consentMsg As String = Nothing
-            cd = "select consent_msg from report_settings"
+            strSql = "select consent_msg from report_settings"
 
-            dr = dbHelper.ExecuteReader(gDBConnection1, CommandType.Text, cd)
+            dr = dbHelper.ExecuteReader(gDBConnection1, CommandType.Text, strSql)
             Do While dr.Read
                 consentMsg = sNullToEmpty(dr("consent_msg"))
             Loop
@@ -1617,25 +1617,25 @@ Partial Public Class ReportViewer
             signature.Text = "Patient Signature: ____________________________________________________"
             pageFooter.Children.Add(signature)
         End If
-        fieldName.Style.Font = New System.Drawing.Font("Arial", 20, System.Drawing.FontStyle.Regular)
-        fieldName.Style.TextAlignHorz = C1.C1Preview.AlignHorzEnum.Center
+        officeName.Style.Font = New System.Drawing.Font("Arial", 20, System.Drawing.FontStyle.Regular)
+        officeName.Style.TextAlignHorz = C1.C1Preview.AlignHorzEnum.Center
 
         'doctor info
         doctorInfo.Style.Font = New System.Drawing.Font("Arial", 12, System.Drawing.FontStyle.Regular)
         doctorInfo.Style.TextAlignHorz = C1.C1Preview.AlignHorzEnum.Center
         ' The office header comes from the payment's case. If the case has no office row, the name
         ' and address stay blank.
-        cd = "select o.name, o.address1, o.city, o.state, o.zip, o.phone1 from offices o, cases c where c.case_id=" & _caseId.ToString & " and o.office_id=c.office_id"
-        dr = dbHelper.ExecuteReader(gDBConnection1, CommandType.Text, cd)
+        strSql = "select o.name, o.address1, o.city, o.state, o.zip, o.phone1 from offices o, cases c where c.case_id=" & _caseId.ToString & " and o.office_id=c.office_id"
+        dr = dbHelper.ExecuteReader(gDBConnection1, CommandType.Text, strSql)
         Do While dr.Read
-            fieldName.Text = sNullToEmpty(dr("name")) & vbNewLine
+            officeName.Text = sNullToEmpty(dr("name")) & vbNewLine
             doctorInfo.Text = sNullToEmpty(dr("address1")) & vbNewLine & sNullToEmpty(dr("city")) & ", " + sNullToEmpty(dr("state")) + " " & sNullToEmpty(dr("zip")) + vbNewLine + sNullToEmpty(dr("phone1"))
         Loop
         dr.Close()
 
         patientInfo.Style.Font = New System.Drawing.Font("Arial", 11, System.Drawing.FontStyle.Regular)
-        cd = "select first_name,last_name, address_1, city, state, zip, phone_1 from patient where patient_id=" & _patientId.ToString
-        dr = dbHelper.ExecuteReader(gDBConnection1, CommandType.Text, cd)
+        strSql = "select first_name,last_name, address_1, city, state, zip, phone_1 from patient where patient_id=" & _patientId.ToString
+        dr = dbHelper.ExecuteReader(gDBConnection1, CommandType.Text, strSql)
         Do While dr.Read
             patientInfo.Text = vbNewLine & sNullToEmpty(dr("last_name")) & ", " & sNullToEmpty(dr("first_name")) & vbNewLine & sNullToEmpty(dr("address_1")) & _
             vbNewLine & sNullToEmpty(dr("city")) & ", " + sNullToEmpty(dr("state")) + " " & sNullToEmpty(dr("zip")) + vbNewLine + sNullToEmpty(dr("phone_1"))
@@ -1645,7 +1645,7 @@ Partial Public Class ReportViewer
         ' The date of service printed is the payment's date, PaymentDt.
         serviceDate.Text = vbNewLine & "Date of Service:  " & PaymentDt.ToString("MM/dd/yyyy") & vbNewLine & vbNewLine
         footer.Style.Font = New Font("Arial", 11, FontStyle.Regular)
-        doc.Body.Children.Add(fieldName)
+        doc.Body.Children.Add(officeName)
         doc.Body.Children.Add(doctorInfo)
         doc.Body.Children.Add(patientInfo)
         doc.Body.Children.Add(serviceDate)
@@ -1657,8 +1657,8 @@ Partial Public Class ReportViewer
         doc.PageLayouts.LastPage.PageFooter = pageFooter
         ' The footer height is built as number and unit, for example "1.5" & "in" gives "1.5in".
         ' It is applied only when both strings are non-empty.
-        If footerHeightStr <> "" And footerSettingsString <> "" Then
-            doc.PageLayouts.LastPage.PageFooter.Height = footerHeightStr & footerSettingsString
+        If footerHeightStr <> "" And footerHeightUnit <> "" Then
+            doc.PageLayouts.LastPage.PageFooter.Height = footerHeightStr & footerHeightUnit
         End If
 
 
@@ -1673,14 +1673,14 @@ Partial Public Class ReportViewer
         Dim dr As System.Data.SqlClient.SqlDataReader = Nothing
         Dim i, j As Integer
         Dim para As C1.C1Preview.RenderParagraph
-        Dim totalPrice As Double = 0.0 ' unit price
-        Dim unitCount As Decimal = 0 ' the charge: a line total with tax
+        Dim unitPrice As Double = 0.0
+        Dim charge As Decimal = 0 ' a line total with tax
         Dim amount As Double = 0.0 'amount of cpt code=unit*quantity
-        Dim totalPrice1 As Decimal = 0
+        Dim credit As Decimal = 0
         Dim codeDesc As String = ""
         Dim codeDescEntry As String = ""
         Dim codeDescription As String = ""
-        Dim dxCodes As String = ""
+        Dim paymentDate As String = ""
         Dim DESCRIPTIONCOL, CodeCol As Integer
         Dim PaymentDescriptionCol, ChargeCol, CreditCol, RefundReceivedCol As Integer
         Dim footer As C1.C1Preview.RenderArea
@@ -1690,13 +1690,13 @@ Partial Public Class ReportViewer
         Dim table1 As C1.C1Preview.RenderTable
         Dim tblCol, tblRow, row As Integer
         Dim arr(0) As Rectangle
-        Dim fieldName, doctorInfo, dateRange, patientInfo As C1.C1Preview.RenderField
-        Dim footerSettingsString As String
+        Dim officeName, doctorInfo, dateRange, patientInfo As C1.C1Preview.RenderField
+        Dim strSql As String
         Dim tableArea As New C1.C1Preview.RenderArea ' area that holds table and package info
         Dim topInfoArea As C1.C1Preview.RenderArea ' area holding top info such as patient/dr offices, account number, date of service
 
 
-        fieldName = New C1.C1Preview.RenderField
+        officeName = New C1.C1Preview.RenderField
         doctorInfo = New C1.C1Preview.RenderField
         dateRange = New C1.C1Preview.RenderField
         patientInfo = New C1.C1Preview.RenderField
@@ -1763,16 +1763,14 @@ Partial Public Class ReportViewer
                     codeDescEntry = fgrow(2)
                 End If
                 If Not fgrow(12) = 0.0 Then
-                    totalPrice1 = fgrow(12)
+                    credit = fgrow(12)
                 End If
-                ' Column 13 holds the payment date string, so dxCodes carries the date that fills
-                ' the Date column.
-                dxCodes = fgrow(13)
-                totalPrice = fgrow(5)
-                unitCount = fgrow(11)
-                amount = totalPrice * unitCount
+                paymentDate = fgrow(13)
+                unitPrice = fgrow(5)
+                charge = fgrow(11)
+                amount = unitPrice * charge
                 row = table1.Rows.Count
-                table1.Cells(row, DESCRIPTIONCOL).Text = dxCodes
+                table1.Cells(row, DESCRIPTIONCOL).Text = paymentDate
                 table1.Cells(row, DESCRIPTIONCOL).SpanCols = 1
                 table1.Cells(row, DESCRIPTIONCOL).SpanRows = 2
                 table1.Cells(row, DESCRIPTIONCOL).Style.TextAlignHorz = C1.C1Preview.AlignHorzEnum.Center
@@ -1786,8 +1784,8 @@ Partial Public Class ReportViewer
                 table1.Cells(row, CodeCol).Style.TextAlignHorz = C1.C1Preview.AlignHorzEnum.Center
                 table1.Cells(row, CodeCol).Style.TextAlignVert = C1.C1Preview.AlignVertEnum.Center
                 'Charge Col
-                If Not unitCount = 0.0 Then
-                    table1.Cells(row, ChargeCol).Text = unitCount.ToString("c")
+                If Not charge = 0.0 Then
+                    table1.Cells(row, ChargeCol).Text = charge.ToString("c")
                     table1.Cells(row, ChargeCol).Style.TextAlignHorz = C1.C1Preview.AlignHorzEnum.Right
                     table1.Cells(row, ChargeCol).Style.TextAlignVert = C1.C1Preview.AlignVertEnum.Center
                 Else
@@ -1798,7 +1796,7 @@ Partial Public Class ReportViewer
                 table1.Cells(row, ChargeCol).SpanRows = 2
                 table1.Cells(row, ChargeCol).SpanCols = 1
                 If Not fgrow(12) = 0.0 Then
-                    table1.Cells(row, CreditCol).Text = totalPrice1.ToString("c")
+                    table1.Cells(row, CreditCol).Text = credit.ToString("c")
                     table1.Cells(row, CreditCol).Style.TextAlignHorz = C1.C1Preview.AlignHorzEnum.Right
                     table1.Cells(row, CreditCol).Style.TextAlignVert = C1.C1Preview.AlignVertEnum.Center
                 Else
@@ -1905,26 +1903,26 @@ Partial Public Class ReportViewer
         table1.Cells(row, 1).Style.Borders.All = C1.C1Preview.LineDef.Empty
         tableArea.Children.Add(table1)
         title = New C1.C1Preview.RenderText("Printed Date: " & Now.ToShortDateString, New Font("Arial", 12, FontStyle.Regular), C1.C1Preview.AlignHorzEnum.Right)
-        fieldName.Style.Font = New Font("Arial", 20, FontStyle.Regular)
-        fieldName.Style.TextAlignHorz = C1.C1Preview.AlignHorzEnum.Center
+        officeName.Style.Font = New Font("Arial", 20, FontStyle.Regular)
+        officeName.Style.TextAlignHorz = C1.C1Preview.AlignHorzEnum.Center
 
         'doctor info
         doctorInfo.Style.Font = New Font("Arial", 12, FontStyle.Regular)
         doctorInfo.Style.TextAlignHorz = C1.C1Preview.AlignHorzEnum.Center
         ' The office is chosen by a fixed id here, not by _caseId as in the receipt.
-        footerSettingsString = "select o.name, o.address1, o.city, o.state, o.zip, o.phone1 from offices o, cases c where o.office_id=1"
-        dr = dbHelper.ExecuteReader(gDBConnection1, CommandType.Text, footerSettingsString)
+        strSql = "select o.name, o.address1, o.city, o.state, o.zip, o.phone1 from offices o, cases c where o.office_id=1"
+        dr = dbHelper.ExecuteReader(gDBConnection1, CommandType.Text, strSql)
         Do While dr.Read
-            fieldName.Text = vbNewLine & sNullToEmpty(dr("name")) & vbNewLine
+            officeName.Text = vbNewLine & sNullToEmpty(dr("name")) & vbNewLine
             doctorInfo.Text = sNullToEmpty(dr("address1")) & vbNewLine & sNullToEmpty(dr("city")) & ", " + sNullToEmpty(dr("state")) + " " & sNullToEmpty(dr("zip")) + vbNewLine + sNullToEmpty(dr("phone1"))
         Loop
         dr.Close()
         topInfoArea.Children.Add(title)
-        topInfoArea.Children.Add(fieldName)
+        topInfoArea.Children.Add(officeName)
         topInfoArea.Children.Add(doctorInfo)
         patientInfo.Style.Font = New Font("Arial", 11, FontStyle.Regular)
-        footerSettingsString = "select first_name,last_name, address_1, city, state, zip, phone_1 from patient where patient_id=" & _patientId.ToString
-        dr = dbHelper.ExecuteReader(gDBConnection1, CommandType.Text, footerSettingsString)
+        strSql = "select first_name,last_name, address_1, city, state, zip, phone_1 from patient where patient_id=" & _patientId.ToString
+        dr = dbHelper.ExecuteReader(gDBConnection1, CommandType.Text, strSql)
         Do While dr.Read
             patientInfo.Text = vbNewLine & sNullToEmpty(dr("last_name")) & ", " & sNullToEmpty(dr("first_name")) & vbNewLine & sNullToEmpty(dr("address_1")) & _
             vbNewLine & sNullToEmpty(dr("city")) & ", " + sNullToEmpty(dr("state")) + " " & sNullToEmpty(dr("zip")) + vbNewLine + sNullToEmpty(dr("phone_1"))
@@ -2014,7 +2012,7 @@ Partial Public Class ReportViewer
     ''' </summary>
     Public Sub GetFeeHistory()
         ' get all the information from the patient_payment table
-        Dim drrand As System.Data.SqlClient.SqlDataReader = Nothing
+        Dim dr As System.Data.SqlClient.SqlDataReader = Nothing
         Dim unitPrice, chargesTotal, creditsTotal, totalDueForDate As Decimal
         Dim firstVisit As Boolean = True
         Dim feeProfileId, paymentId, caseId As Integer
@@ -2059,13 +2057,13 @@ Partial Public Class ReportViewer
         strSql += " order by a.payment_dt Asc, detail_id "
 
 
-        drrand = dbHelper.ExecuteReader(gDBConnection1, CommandType.Text, strSql)
-        Do While drrand.Read
+        dr = dbHelper.ExecuteReader(gDBConnection1, CommandType.Text, strSql)
+        Do While dr.Read
 
             ' _date starts as the default DateTime, so the first row always opens a header row.
             ' The comparison uses the full payment_dt, time included, so two payments on the same
             ' day at different times get separate header rows.
-            If Not _date = dtNullToEmpty(drrand("payment_dt")) Then
+            If Not _date = dtNullToEmpty(dr("payment_dt")) Then
                 ' The balance for the previous date is written into that date's header row once
                 ' the next date begins. The last date's balance is written after the loop.
                 If Not firstVisit Then  ' put in total below
@@ -2079,50 +2077,50 @@ Partial Public Class ReportViewer
                 ' Balance Due text do not reach the printed table.
                 _headerRowIndexes.Add(currentRow.Index)
 
-                If Not sNullToEmpty(drrand("visit_description")) = "" Then
-                    fgFeeHistory(objRow.Index, 0) = CDate(dtNullToEmpty(drrand(0))).ToShortDateString & " - " & sNullToEmpty(drrand("visit_description"))
+                If Not sNullToEmpty(dr("visit_description")) = "" Then
+                    fgFeeHistory(objRow.Index, 0) = CDate(dtNullToEmpty(dr(0))).ToShortDateString & " - " & sNullToEmpty(dr("visit_description"))
                 Else
-                    fgFeeHistory(objRow.Index, 0) = CDate(dtNullToEmpty(drrand(0))).ToShortDateString
+                    fgFeeHistory(objRow.Index, 0) = CDate(dtNullToEmpty(dr(0))).ToShortDateString
                 End If
-                fgFeeHistory(objRow.Index, 6) = intNullToEmpty(drrand("payment_id")) 'payment id
-                fgFeeHistory(objRow.Index, 7) = intNullToEmpty(drrand("case_id")) 'case id
-                fgFeeHistory(objRow.Index, 8) = intNullToEmpty(drrand("fee_profile_id")) 'fee profile_id
-                fgFeeHistory(objRow.Index, 9) = intNullToEmpty(drrand("appointment_id")) 'appointment_id
+                fgFeeHistory(objRow.Index, 6) = intNullToEmpty(dr("payment_id")) 'payment id
+                fgFeeHistory(objRow.Index, 7) = intNullToEmpty(dr("case_id")) 'case id
+                fgFeeHistory(objRow.Index, 8) = intNullToEmpty(dr("fee_profile_id")) 'fee profile_id
+                fgFeeHistory(objRow.Index, 9) = intNullToEmpty(dr("appointment_id")) 'appointment_id
                 objRow.Style = fgFeeHistory.Styles("DateRow")
-                _date = dtNullToEmpty(drrand(0)) 'pat_payment.payment_dt
-                caseId = intNullToEmpty(drrand("case_id"))
-                paymentId = intNullToEmpty(drrand("payment_id"))
-                feeProfileId = intNullToEmpty(drrand("fee_profile_id"))
+                _date = dtNullToEmpty(dr(0)) 'pat_payment.payment_dt
+                caseId = intNullToEmpty(dr("case_id"))
+                paymentId = intNullToEmpty(dr("payment_id"))
+                feeProfileId = intNullToEmpty(dr("fee_profile_id"))
                 ' The rate is stored as a fraction here, so 8.25 becomes 0.0825. This overwrites
                 ' the shared taxRate field, which CalculateTotals sets to the percent value
                 ' instead.
-                taxRate = CDbl(decNullToZero(drrand("tax_rate"))) * 0.01
+                taxRate = CDbl(decNullToZero(dr("tax_rate"))) * 0.01
                 firstVisit = False
                 totalDueForDate = 0
             End If
             objRow = fgFeeHistory.Rows.Add
 
-            fgFeeHistory(objRow.Index, 1) = sNullToEmpty(drrand("cpt_code"))
-            fgFeeHistory(objRow.Index, 2) = sNullToEmpty(drrand("alternate_code"))
+            fgFeeHistory(objRow.Index, 1) = sNullToEmpty(dr("cpt_code"))
+            fgFeeHistory(objRow.Index, 2) = sNullToEmpty(dr("alternate_code"))
             ' A detail line with neither a code nor an alternate code counts as a payment. Its
             ' amount goes to column 12 as a credit and is subtracted from the running balance for
             ' that date.
-            If sNullToEmpty(drrand("cpt_code")) = "" And sNullToEmpty(drrand("alternate_code")) = "" Then
-                fgFeeHistory(objRow.Index, 3) = sNullToEmpty(drrand("payment_description"))
+            If sNullToEmpty(dr("cpt_code")) = "" And sNullToEmpty(dr("alternate_code")) = "" Then
+                fgFeeHistory(objRow.Index, 3) = sNullToEmpty(dr("payment_description"))
                 ' GetDecimal(4) reads b.amt by position in the select list, so that column must
                 ' stay fifth. It also needs amt to be non-NULL, because GetDecimal throws on a
                 ' NULL before decNullToZero sees the value.
-                fgFeeHistory(objRow.Index, 12) = decNullToZero(drrand.GetDecimal(4))
-                totalDueForDate = totalDueForDate - decNullToZero(drrand.GetDecimal(4))
+                fgFeeHistory(objRow.Index, 12) = decNullToZero(dr.GetDecimal(4))
+                totalDueForDate = totalDueForDate - decNullToZero(dr.GetDecimal(4))
                 objRow.Style = fgFeeHistory.Styles("PaymentRow")
-                creditsTotal = creditsTotal + decNullToZero(drrand.GetDecimal(4))
+                creditsTotal = creditsTotal + decNullToZero(dr.GetDecimal(4))
             Else
-                fgFeeHistory(objRow.Index, 3) = sNullToEmpty(drrand("description")) 'cpt description or payment description
-                fgFeeHistory(objRow.Index, 4) = intNullToEmpty(drrand("units")) ' unit
-                fgFeeHistory(objRow.Index, 5) = decNullToZero(drrand.GetDecimal(4)) ' there's no unit price in the payment_patient_detail table--> total price (with tax) is just placed there for now
-                unitCount = intNullToEmpty(drrand("units")) ' unit
-                unitPrice = decNullToZero(drrand.GetDecimal(4)) 'amt
-                If sNullToEmpty(drrand("taxable")) = "Y" Then
+                fgFeeHistory(objRow.Index, 3) = sNullToEmpty(dr("description")) 'cpt description or payment description
+                fgFeeHistory(objRow.Index, 4) = intNullToEmpty(dr("units")) ' unit
+                fgFeeHistory(objRow.Index, 5) = decNullToZero(dr.GetDecimal(4)) ' there's no unit price in the payment_patient_detail table--> total price (with tax) is just placed there for now
+                unitCount = intNullToEmpty(dr("units")) ' unit
+                unitPrice = decNullToZero(dr.GetDecimal(4)) 'amt
+                If sNullToEmpty(dr("taxable")) = "Y" Then
                     ' Tax is rounded per line to two places. Math.Round on a Decimal rounds a
                     ' midpoint to the even digit. For example, 2 × 45.00 × 0.0825 = 7.425 becomes
                     ' 7.42.
@@ -2137,15 +2135,15 @@ Partial Public Class ReportViewer
                 totalDueForDate = totalDueForDate + (unitCount * unitPrice) + tax
                 chargesTotal = chargesTotal + (unitCount * unitPrice) + tax
             End If
-            fgFeeHistory(objRow.Index, 6) = intNullToEmpty(drrand("payment_id")) 'payment id
-            fgFeeHistory(objRow.Index, 7) = intNullToEmpty(drrand("case_id")) 'case id
-            fgFeeHistory(objRow.Index, 8) = intNullToEmpty(drrand("fee_profile_id")) 'fee profile_id
-            fgFeeHistory(objRow.Index, 9) = intNullToEmpty(drrand("appointment_id")) 'appointment_id
+            fgFeeHistory(objRow.Index, 6) = intNullToEmpty(dr("payment_id")) 'payment id
+            fgFeeHistory(objRow.Index, 7) = intNullToEmpty(dr("case_id")) 'case id
+            fgFeeHistory(objRow.Index, 8) = intNullToEmpty(dr("fee_profile_id")) 'fee profile_id
+            fgFeeHistory(objRow.Index, 9) = intNullToEmpty(dr("appointment_id")) 'appointment_id
             ' hidden column for sorting
-            fgFeeHistory(objRow.Index, 13) = dtNullToEmpty(drrand("payment_dt")).ToShortDateString 'payment date
+            fgFeeHistory(objRow.Index, 13) = dtNullToEmpty(dr("payment_dt")).ToShortDateString 'payment date
 
         Loop
-        drrand.Close()
+        dr.Close()
         ' firstVisit is still True only when the query returned no rows. In that case there is no
         ' header row to write a balance into.
         If Not firstVisit Then ' put in total below
