@@ -662,15 +662,12 @@ Partial Public Class ReportViewer
     Private Sub RunCompletedApptsReport()
         Dim command As New SqlClient.SqlCommand
         Dim unionDesc, sqlStr As String
-        Dim sqlStr2 As String = ""
-        Dim dropPref As String = ""
         Dim _dt As DateTime
         Dim breakByRow As DataRow
         Dim dr As SqlClient.SqlDataReader
         Dim ds As New ReportDataSet
         Dim Completed As String = ""
         Dim patientFirstAndLastName As String = ""
-        Dim Patient As String = ""
         Dim BreakByUserName As String = ""
         Dim sqlOrderBy As String = ""
         Dim totalCount As Integer = 0
@@ -715,7 +712,7 @@ Partial Public Class ReportViewer
                 " and a.service_type_id=s.service_type_id and a.status_id=a_s.status_id and a.patient_id=p.patient_id group by s.description, a_s.description, p.first_name, p.last_name, a.check_out_time "
                 sqlOrderBy = " order by 1,2 "
             End If
-            unionDesc = sqlStr & dropPref & sqlStr2 & sqlOrderBy
+            unionDesc = sqlStr & sqlOrderBy
             command.CommandTimeout = 90
             command.CommandText = unionDesc
             command.Connection = gDBConnection1
@@ -725,7 +722,6 @@ Partial Public Class ReportViewer
             ' previous record, then loads the current one. The last record is written after the
             ' loop.
             Do While dr.Read()
-                Patient = sNullToEmpty(dr("pro_name"))
                 If BreakByUserName <> "" Then
                     breakByRow = ds.AppointmentData.NewRow()
                     breakByRow("Completed") = Completed
@@ -773,14 +769,12 @@ Partial Public Class ReportViewer
         Dim command As New SqlClient.SqlCommand
         Dim _dt As DateTime
         Dim unionDesc, sqlStr As String
-        Dim sqlStr2 As String = ""
         Dim dr As SqlClient.SqlDataReader
         Dim breakByRow As DataRow
         Dim ds As New ReportDataSet
         Dim Missed As String = ""
         Dim Contact As String = ""
         Dim patientFirstAndLastName As String = ""
-        Dim Patient As String = ""
         Dim BreakByUserName As String = ""
         Dim sqlOrderBy As String = ""
         Dim totalCount As Integer = 0
@@ -820,14 +814,13 @@ Partial Public Class ReportViewer
                 " and a.start_dt<getdate() and a.status_id is NULL group by s.description, p.first_name, p.last_name, p.phone_1, a.start_dt,p.address_1,p.city,p.state,p.zip  "
                 sqlOrderBy = " order by 1,2 "
             End If
-            unionDesc = sqlStr & sqlStr2 & sqlOrderBy
+            unionDesc = sqlStr & sqlOrderBy
             command.CommandTimeout = 90
             command.CommandText = unionDesc
             command.Connection = gDBConnection1
             command.CommandType = CommandType.Text
             dr = command.ExecuteReader()
             Do While dr.Read()
-                Patient = sNullToEmpty(dr("pro_name"))
                 If BreakByUserName <> "" Then
                     breakByRow = ds.AppointmentData.NewRow()
                     breakByRow("Missed") = Missed
@@ -881,7 +874,6 @@ Partial Public Class ReportViewer
     ''' </summary>
     Private Sub RunCancelledApptsReport()
 
-        Dim command As New SqlClient.SqlCommand
         Dim unionDesc, sqlStr As String
         Dim _dt As DateTime
         Dim breakByRow As DataRow
@@ -890,7 +882,6 @@ Partial Public Class ReportViewer
         Dim Missed As String = ""
         Dim Contact As String = ""
         Dim patientFirstAndLastName As String = ""
-        Dim Patient As String = ""
         Dim BreakByUserName As String = ""
         Dim sqlOrderBy As String = ""
         Dim totalCount As Integer = 0
@@ -932,8 +923,6 @@ Partial Public Class ReportViewer
         unionDesc = sqlStr & sqlOrderBy
         dr = dbHelper.ExecuteReader(gDBConnection1, CommandType.Text, unionDesc)
         Do While dr.Read()
-            Patient = sNullToEmpty(dr("pro_name"))
-
             If BreakByUserName <> "" Then
                 breakByRow = ds.AppointmentData.NewRow()
                 breakByRow("Missed") = Missed
@@ -975,7 +964,6 @@ Partial Public Class ReportViewer
         PrintPreview.PreviewPane.ZoomMode = C1.Win.C1Preview.ZoomModeEnum.ActualSize
     End Sub
     Private Sub Labels()
-        Dim command As New SqlClient.SqlCommand
         Dim ct As Integer = 0
         Dim ds As New ReportDataSet
         Dim breakByRow As DataRow = Nothing
@@ -1021,11 +1009,6 @@ Partial Public Class ReportViewer
     ''' </summary>
     Private Sub RunReciept()
         Dim doc As New C1.C1Preview.C1PrintDocument
-        Dim command As New SqlClient.SqlCommand
-        Dim sqlstr As String
-        Dim mydtFromTo As String = ""
-
-        sqlstr = ""
         If _rptType = ReportType.Reciept Then
             CreateReciept(doc)
         Else
@@ -1062,7 +1045,6 @@ Partial Public Class ReportViewer
         Dim payTotalPrice As Double = 0.0
         Dim unitCount As Integer = 0
         Dim amount As Double = 0.0
-        Dim cpt_description As String = ""
         Dim codeDescEntry As String = ""
         Dim codeDescription As String = ""
         Dim QuanitityCol As Integer
@@ -1672,18 +1654,14 @@ Partial Public Class ReportViewer
         Dim fgrow As C1.Win.C1FlexGrid.Row
         Dim dr As System.Data.SqlClient.SqlDataReader = Nothing
         Dim i, j As Integer
-        Dim para As C1.C1Preview.RenderParagraph
         Dim unitPrice As Double = 0.0
         Dim charge As Decimal = 0 ' a line total with tax
-        Dim amount As Double = 0.0 'amount of cpt code=unit*quantity
         Dim credit As Decimal = 0
-        Dim codeDesc As String = ""
         Dim codeDescEntry As String = ""
         Dim codeDescription As String = ""
         Dim paymentDate As String = ""
         Dim DESCRIPTIONCOL, CodeCol As Integer
         Dim PaymentDescriptionCol, ChargeCol, CreditCol, RefundReceivedCol As Integer
-        Dim footer As C1.C1Preview.RenderArea
         Dim c As Integer = 0
         Dim title As C1.C1Preview.RenderText
         Dim grp1 As C1.C1Preview.UserCellGroup
@@ -1700,11 +1678,8 @@ Partial Public Class ReportViewer
         doctorInfo = New C1.C1Preview.RenderField
         dateRange = New C1.C1Preview.RenderField
         patientInfo = New C1.C1Preview.RenderField
-        para = New C1.C1Preview.RenderParagraph(doc)
-        footer = New C1.C1Preview.RenderArea(doc)
         table1 = New C1.C1Preview.RenderTable(doc)
         topInfoArea = New C1.C1Preview.RenderArea(doc)
-        title = New C1.C1Preview.RenderText
         tblRow = 6
         tblCol = 8
         DESCRIPTIONCOL = 0
@@ -1768,7 +1743,6 @@ Partial Public Class ReportViewer
                 paymentDate = fgrow(13)
                 unitPrice = fgrow(5)
                 charge = fgrow(11)
-                amount = unitPrice * charge
                 row = table1.Rows.Count
                 table1.Cells(row, DESCRIPTIONCOL).Text = paymentDate
                 table1.Cells(row, DESCRIPTIONCOL).SpanCols = 1
@@ -1980,9 +1954,9 @@ Partial Public Class ReportViewer
             c = c + 1
         Next
 
-        totalCharges = CDbl(amount2)
-        taxRate = CDbl(_taxRate)
-        salesTax = CDbl(taxAmount)
+        totalCharges = amount2
+        taxRate = _taxRate
+        salesTax = taxAmount
         ' Total due is charges plus tax. For example, 90.00 + 7.425 gives 97.425, and the "c"
         ' format prints it rounded to the currency's decimals.
         totalDue = totalCharges + salesTax
@@ -1998,7 +1972,7 @@ Partial Public Class ReportViewer
             End If
             c = c + 1
         Next
-        totalPaid = CDbl(paidAmount)
+        totalPaid = paidAmount
         outstandingDue = totalDue - totalPaid
     End Sub
 #End Region
@@ -2015,7 +1989,6 @@ Partial Public Class ReportViewer
         Dim dr As System.Data.SqlClient.SqlDataReader = Nothing
         Dim unitPrice, chargesTotal, creditsTotal, totalDueForDate As Decimal
         Dim firstVisit As Boolean = True
-        Dim feeProfileId, paymentId, caseId As Integer
         Dim strSql As String = ""
         Dim currentRow As C1.Win.C1FlexGrid.Row = Nothing
         Dim objRow As C1.Win.C1FlexGrid.Row
@@ -2078,9 +2051,9 @@ Partial Public Class ReportViewer
                 _headerRowIndexes.Add(currentRow.Index)
 
                 If Not sNullToEmpty(dr("visit_description")) = "" Then
-                    fgFeeHistory(objRow.Index, 0) = CDate(dtNullToEmpty(dr(0))).ToShortDateString & " - " & sNullToEmpty(dr("visit_description"))
+                    fgFeeHistory(objRow.Index, 0) = dtNullToEmpty(dr(0)).ToShortDateString & " - " & sNullToEmpty(dr("visit_description"))
                 Else
-                    fgFeeHistory(objRow.Index, 0) = CDate(dtNullToEmpty(dr(0))).ToShortDateString
+                    fgFeeHistory(objRow.Index, 0) = dtNullToEmpty(dr(0)).ToShortDateString
                 End If
                 fgFeeHistory(objRow.Index, 6) = intNullToEmpty(dr("payment_id")) 'payment id
                 fgFeeHistory(objRow.Index, 7) = intNullToEmpty(dr("case_id")) 'case id
@@ -2088,13 +2061,10 @@ Partial Public Class ReportViewer
                 fgFeeHistory(objRow.Index, 9) = intNullToEmpty(dr("appointment_id")) 'appointment_id
                 objRow.Style = fgFeeHistory.Styles("DateRow")
                 _date = dtNullToEmpty(dr(0)) 'pat_payment.payment_dt
-                caseId = intNullToEmpty(dr("case_id"))
-                paymentId = intNullToEmpty(dr("payment_id"))
-                feeProfileId = intNullToEmpty(dr("fee_profile_id"))
                 ' The rate is stored as a fraction here, so 8.25 becomes 0.0825. This overwrites
                 ' the shared taxRate field, which CalculateTotals sets to the percent value
                 ' instead.
-                taxRate = CDbl(decNullToZero(dr("tax_rate"))) * 0.01
+                taxRate = decNullToZero(dr("tax_rate")) * 0.01
                 firstVisit = False
                 totalDueForDate = 0
             End If
@@ -2149,12 +2119,12 @@ Partial Public Class ReportViewer
         If Not firstVisit Then ' put in total below
             fgFeeHistory(currentRow.Index, 3) = "Balance Due: " & totalDueForDate.ToString("c")
         End If
-        totalCharges = CDbl(chargesTotal)
-        totalCredits = CDbl(creditsTotal)
+        totalCharges = chargesTotal
+        totalCredits = creditsTotal
 
         ' The history total is charges minus credits. It replaces any totalDue left by the receipt
         ' path.
-        totalDue = CDbl(chargesTotal - creditsTotal)
+        totalDue = chargesTotal - creditsTotal
     End Sub
 
 #End Region
